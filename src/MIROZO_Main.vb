@@ -79,9 +79,9 @@ Public Class MIROZO_Main
             ' Under the debugger the resources folder is looked up two levels above the startup
             ' folder, and outside it next to the executable. mech_*.jpg and mirozo.pdf are both
             ' loaded from this prefix.
-            ResourceFilePathPrefix = Path.GetFullPath(Application.StartupPath + "\..\..\resources\")
+            ResourceFilePathPrefix = Path.GetFullPath(Path.Combine(Application.StartupPath, "..", "..", "resources") & Path.DirectorySeparatorChar)
         Else
-            ResourceFilePathPrefix = Application.StartupPath + "\resources\"
+            ResourceFilePathPrefix = Path.Combine(Application.StartupPath, "resources") & Path.DirectorySeparatorChar
         End If
 
         'initializations
@@ -897,6 +897,13 @@ Public Class MIROZO_Main
     '========================================
 
 
+
+    ''' <summary>
+    ''' Stores the size, as Bode and Results do, so the Load handler keeps the designed size.
+    ''' </summary>
+    Private Sub MIROZO_Main_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        mainsize = Me.Size
+    End Sub
 
     Private Sub N_numFreq_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles N_numFreq.ValueChanged
         num_freq = Convert.ToInt32(N_numFreq.Value)
