@@ -2,6 +2,13 @@ Imports ZedGraph
 
 Public Class Bode
 
+    Public Sub New()
+        InitializeComponent()
+        ' Bode_Resize stores the size for the next window, so it handles Resize only once the
+        ' designer has laid out this one.
+        AddHandler Me.Resize, AddressOf Bode_Resize
+    End Sub
+
     Private Sub Bode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Setting the size may raise Resize; the calls below still lay out the charts when the
@@ -80,7 +87,7 @@ Public Class Bode
 
     End Sub
 
-    Private Sub Bode_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub Bode_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ZSetSize()
         PhiSetSize()
 

@@ -623,7 +623,6 @@ Partial Class MIROZO_Main
         'PB_mechanism
         '
         Me.PB_mechanism.ErrorImage = Nothing
-        Me.PB_mechanism.ImageLocation = "10,10"
         Me.PB_mechanism.InitialImage = Nothing
         Me.PB_mechanism.Location = New System.Drawing.Point(5, 5)
         Me.PB_mechanism.Name = "PB_mechanism"

@@ -305,7 +305,7 @@ Public Class MIROZO_Main
 
         'making sure the arrays frequencies etc. have the right size
         ReDim Preserve ZRe(num_freq - 1), ZIm(num_freq - 1), Minus_ZIm(num_freq - 1), Frequencies(num_freq - 1)
-        ReDim Preserve ZAbs(num_freq - 1), ZPhi(num_freq - 1), LNFREQ(num_freq - 1), LnZAbs(num_freq - 1)
+        ReDim Preserve ZAbs(num_freq - 1), ZPhi(num_freq - 1), LNFREQ(num_freq - 1), LnZAbs(num_freq - 1), Omega(num_freq - 1)
         ReDim Preserve DataZRe(Data_num_freq - 1), DataZIm(Data_num_freq - 1), DataMinus_ZIm(Data_num_freq - 1), DataFrequencies(Data_num_freq - 1)
         ReDim Preserve DataZAbs(Data_num_freq - 1), DataZPhi(Data_num_freq - 1), DataLNFREQ(Data_num_freq - 1), DataLnZAbs(Data_num_freq - 1)
         generate_frequencies()

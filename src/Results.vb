@@ -1,5 +1,12 @@
 Public Class Results
 
+    Public Sub New()
+        InitializeComponent()
+        ' Results_Resize stores the size for the next window, so it handles Resize only once the
+        ' designer has laid out this one.
+        AddHandler Me.Resize, AddressOf Results_Resize
+    End Sub
+
     Private Sub Results_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This raises Resize, which fits the plot and stores the size before the graph is built.
         Me.Size = nyquistsize
@@ -50,7 +57,7 @@ Public Class Results
     ''' <summary>
     ''' Keeps the plot filling the window and stores the size so the window reopens at it.
     ''' </summary>
-    Private Sub Results_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub Results_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
         SetSize()
         nyquistsize = Me.Size
     End Sub
