@@ -938,6 +938,8 @@ Public Class MIROZO_Main
             RTB_Data.Text &= LINEIN.ReadLine()  ' prints first line (assumes first line is header line)
             RTB_Data.Text &= Environment.NewLine
             i = 0
+            ReDim DataFrequencies(num_freq_limit - 1), DataZRe(num_freq_limit - 1), DataZIm(num_freq_limit - 1), DataMinus_ZIm(num_freq_limit - 1)
+            ReDim DataZAbs(num_freq_limit - 1), DataZPhi(num_freq_limit - 1), DataLNFREQ(num_freq_limit - 1), DataLnZAbs(num_freq_limit - 1)
             While LINEIN.Peek() > -1
                 INLINE = LINEIN.ReadLine()
                 ' Each later line needs at least three comma-separated numbers: frequency, ZRe,
@@ -949,6 +951,12 @@ Public Class MIROZO_Main
                 DataZIm(i) = Double.Parse(temp(2))
                 ' The sign matches Minus_ZIm for the simulated data.
                 DataMinus_ZIm(i) = -DataZIm(i)
+                ' The Bode values, as generate_frequencies and calculate_remaining_Z give them for
+                ' the simulated data.
+                DataLNFREQ(i) = Math.Log(DataFrequencies(i))
+                DataZAbs(i) = Math.Sqrt((DataZRe(i) ^ 2) + (DataZIm(i) ^ 2))
+                DataZPhi(i) = Math.Atan(DataZIm(i) / DataZRe(i))
+                DataLnZAbs(i) = Math.Log(DataZAbs(i))
                 i = i + 1
                 RTB_Data.Text &= INLINE & Environment.NewLine
             End While
