@@ -2,6 +2,7 @@ Imports System.IO
 Imports ZedGraph
 
 Public Class FileTests
+    Implements IDisposable
 
     Private ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "dalnovo-" & Guid.NewGuid().ToString("N"))).FullName
 
@@ -81,6 +82,10 @@ Public Class FileTests
                  Assert.Equal(New PointPair(Math.Log(10), Math.Atan(-5 / 15)), bodePhi(1))
                  Assert.Equal(3, bodeZ.Count)
              End Sub)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(folder, True)
     End Sub
 
     <Fact>

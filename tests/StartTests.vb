@@ -52,6 +52,7 @@ Public Class StartTests
         window = StartProgram(settings.FullName)
         Dim geometry = Run("xdotool", "getwindowgeometry " & window.Item2)
         window.Item1.Kill()
+        settings.Delete(True)
         Assert.Matches("Position: 123,77\b", geometry)
     End Sub
 
