@@ -13,6 +13,12 @@ Public Class FileTests
                 main.txt_Km30, main.txt_bm3, main.txt_Km40, main.txt_bm4, main.txt_Tau}
     End Function
 
+    ''' <summary>The 24 values in write_param_values' order.</summary>
+    Private Shared Function Parameters(ByVal main As DALNOVO.MIROZO_Main) As String()
+        Dim texts = Fields(main).Select(Function(b) b.Text)
+        Return {main.CB_mechanisms.SelectedIndex.ToString()}.Concat(texts.Take(3)).Concat({main.N_numFreq.Value.ToString()}).Concat(texts.Skip(3)).ToArray()
+    End Function
+
     <Fact>
     Public Sub SaveWritesEveryFieldAndOpenRestoresThem()
         OnUi(Sub()
@@ -25,7 +31,7 @@ Public Class FileTests
                  For i = 0 To boxes.Length - 1
                      boxes(i).Text = (i + 1).ToString() & ".5"
                  Next
-                 Dim expected = {"5"}.Concat(boxes.Take(3).Select(Function(b) b.Text)).Concat({"42"}).Concat(boxes.Skip(3).Select(Function(b) b.Text)).ToArray()
+                 Dim expected = Parameters(main)
 
                  Answering(Sub() main.ToolStripMenuItem2.PerformClick(), file, "")
                  Assert.Equal(expected, IO.File.ReadAllLines(file))
@@ -36,10 +42,7 @@ Public Class FileTests
                      box.Text = "0"
                  Next
                  Answering(Sub() main.ToolStripMenuItem1.PerformClick(), file)
-                 Assert.Equal(5, main.CB_mechanisms.SelectedIndex)
-                 Assert.Equal(42D, main.N_numFreq.Value)
-                 Assert.Equal(expected.Skip(5), boxes.Skip(3).Select(Function(b) b.Text))
-                 Assert.Equal(expected.Skip(1).Take(3), boxes.Take(3).Select(Function(b) b.Text))
+                 Assert.Equal(expected, Parameters(main))
              End Sub)
     End Sub
 
@@ -73,9 +76,9 @@ Public Class FileTests
                  Assert.Equal("Number of data points = 3", Assert.Single(messages).Trim())
 
                  main.btn_run.PerformClick()
-                 Dim complexPlane = Nyquist().ZGC_Nyquist.GraphPane.CurveList("Experimental").Points
-                 Dim bodeZ = Bode().ZGC_Bode_Z.GraphPane.CurveList("Experimental").Points
-                 Dim bodePhi = Bode().ZGC_Bode_phi.GraphPane.CurveList("Experimental").Points
+                 Dim complexPlane = Curve(Nyquist().ZGC_Nyquist, "Experimental").Points
+                 Dim bodeZ = Curve(Bode().ZGC_Bode_Z, "Experimental").Points
+                 Dim bodePhi = Curve(Bode().ZGC_Bode_phi, "Experimental").Points
                  Assert.Equal(3, complexPlane.Count)
                  Assert.Equal(New PointPair(15, 5), complexPlane(1))
                  Assert.Equal(New PointPair(Math.Log(10), Math.Log(Math.Sqrt(15 ^ 2 + 5 ^ 2))), bodeZ(1))
@@ -96,7 +99,7 @@ Public Class FileTests
                  Assert.False(main.Btn_load_data.Enabled)
                  main.btn_run.PerformClick()
                  For Each graph In {Nyquist().ZGC_Nyquist, Bode().ZGC_Bode_Z, Bode().ZGC_Bode_phi}
-                     Assert.Null(graph.GraphPane.CurveList("Experimental"))
+                     Assert.Null(Curve(graph, "Experimental"))
                  Next
              End Sub)
     End Sub

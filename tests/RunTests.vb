@@ -1,5 +1,3 @@
-Imports ZedGraph
-
 Public Class RunTests
 
     Public Shared ReadOnly Mechanisms As New TheoryData(Of Integer, String(), Double, Double) From {
@@ -13,10 +11,6 @@ Public Class RunTests
     Private Shared Sub AssertClose(ByVal expected As Double, ByVal actual As Double)
         Assert.True(Math.Abs(actual - expected) <= 0.000001 * Math.Abs(expected), "expected " & expected & ", got " & actual)
     End Sub
-
-    Private Shared Function Curve(ByVal graph As ZedGraphControl, ByVal label As String) As CurveItem
-        Return graph.GraphPane.CurveList(label)
-    End Function
 
     ''' <summary>
     ''' Select, then Run with the default values: the mechanism's fields show, the list has a row a

@@ -62,6 +62,10 @@ Friend Module Ui
         Return DALNOVO.My.MyProject.Forms.Results
     End Function
 
+    Friend Function Curve(ByVal graph As ZedGraph.ZedGraphControl, ByVal label As String) As ZedGraph.CurveItem
+        Return graph.GraphPane.CurveList(label)
+    End Function
+
     Friend Function OpenPlots() As Integer
         Return Application.OpenForms.Cast(Of Form)().Count(Function(f) TypeOf f Is DALNOVO.Bode OrElse TypeOf f Is DALNOVO.Results)
     End Function
