@@ -366,9 +366,13 @@ Public Class MIROZO_Main
     Handles HelpToolStripMenuItem2.Click
 
         Dim documentationfilename As String = ResourceFilePathPrefix & "mirozo.pdf"
-        ' The PDF opens in the program associated with .pdf files. Process.Start throws if the
-        ' file or the association is missing.
-        System.Diagnostics.Process.Start(documentationfilename)
+        ' The PDF opens in the program associated with .pdf files. Where the platform refuses to
+        ' open a document itself (Mono throws Win32Exception), xdg-open is handed the same path.
+        Try
+            System.Diagnostics.Process.Start(documentationfilename)
+        Catch ex As System.ComponentModel.Win32Exception
+            System.Diagnostics.Process.Start("xdg-open", """" & documentationfilename & """")
+        End Try
 
     End Sub
 

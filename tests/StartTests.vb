@@ -35,6 +35,32 @@ Public Class StartTests
              End Sub)
     End Sub
 
+    ''' <summary>Help > Help hands the guide to xdg-open (a stand-in first on PATH) where Mono cannot open a document.</summary>
+    <Fact>
+    Public Sub HelpOpensTheGuideAndTheProgramGoesOn()
+        Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "dalnovo-xdg-" & Guid.NewGuid().ToString("N")))
+        Dim opened = Path.Combine(folder.FullName, "opened")
+        Dim script = Path.Combine(folder.FullName, "xdg-open")
+        File.WriteAllText(script, "#!/bin/sh" & vbLf & "printf '%s' ""$@"" > '" & opened & ".part' && mv '" & opened & ".part' '" & opened & "'" & vbLf)
+        Run("chmod", "+x " & script)
+        Dim searchPath = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", folder.FullName & ":" & searchPath)
+        Try
+            OnUi(Sub()
+                     Dim main = StartMain()
+                     main.HelpToolStripMenuItem2.PerformClick()
+                     Assert.True(Threading.SpinWait.SpinUntil(Function() File.Exists(opened), 10000), "xdg-open was not called")
+                     Dim guide = Path.Combine(Application.StartupPath, "resources", "mirozo.pdf")
+                     Assert.Equal(guide, File.ReadAllText(opened))
+                     Assert.True(File.Exists(guide))
+                     Assert.True(main.Visible AndAlso Application.OpenForms.Cast(Of Form)().Contains(main))
+                 End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", searchPath)
+            folder.Delete(True)
+        End Try
+    End Sub
+
     ''' <summary>The program itself: File > Exit ends it, and the window comes back where it was moved.</summary>
     <Fact>
     Public Sub ExitSavesTheWindowLocationForTheNextStart()
