@@ -602,7 +602,7 @@ Public Class MIROZO_Main
             ' Back-substitution into the second equation, so DT1 must be computed first.
             DT2(i) = (Const5 - Const4 * DT1(i)) / den2
 
-            ZfInv(i) = RtInv - F * ((k1 + k2) * DT1(i) + k1 * DT2(i))
+            ZfInv(i) = RtInv - F * ((k1 - k2) * DT1(i) + k1 * DT2(i))
             Z(i) = RSol + New Complex(1, 0) / (ZfInv(i) + New Complex(0, Omega(i) * Cd))
             ZRe(i) = Z(i).Re
             ZIm(i) = Z(i).Im

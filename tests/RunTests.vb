@@ -6,7 +6,7 @@ Public Class RunTests
         {2, {"txt_K10", "txt_K20", "txt_Km10", "txt_b1", "txt_b2", "txt_bm1"}, -102239541.38102584, 12.178584654080534},
         {3, {"txt_K10", "txt_K20", "txt_b1", "txt_b2"}, 12.581402983754238, 0.52368695008739885},
         {4, {"txt_K10", "txt_K20", "txt_b1", "txt_b2"}, 9.9999999999995683, -1.1776681684966488E-17},
-        {5, {"txt_K10", "txt_K20", "txt_K30", "txt_b1", "txt_b2", "txt_b3"}, 409061.0761925616, 12.179872419363965}}
+        {5, {"txt_K10", "txt_K20", "txt_K30", "txt_b1", "txt_b2", "txt_b3"}, 6112265683.29056, 12.17987101907}}
 
     Private Shared Sub AssertClose(ByVal expected As Double, ByVal actual As Double)
         Assert.True(Math.Abs(actual - expected) <= 0.000001 * Math.Abs(expected), "expected " & expected & ", got " & actual)
