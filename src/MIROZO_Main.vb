@@ -395,8 +395,11 @@ Public Class MIROZO_Main
     (ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles ToolStripMenuItem2.Click
 
+        ' A cancelled dialog saves nothing, not even to the file chosen last time.
         If SFD_paramfile.ShowDialog() = DialogResult.OK Then
             savefilename = SFD_paramfile.FileName
+        Else
+            savefilename = ""
         End If
 
         If (savefilename = "") Then

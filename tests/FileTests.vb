@@ -50,9 +50,13 @@ Public Class FileTests
     Public Sub SaveWithoutANameAndABadFileToOpenAreReported()
         OnUi(Sub()
                  Dim main = StartMain()
-                 DALNOVO.modglobals.savefilename = ""
+                 ' A cancelled dialog leaves the file saved last untouched.
+                 Dim saved = Path.Combine(folder, "saved.txt")
+                 File.WriteAllText(saved, "kept")
+                 DALNOVO.modglobals.savefilename = saved
                  Dim messages = Answering(Sub() main.ToolStripMenuItem2.PerformClick(), Nothing, "")
                  Assert.Equal({"Please use a valid file name"}, messages)
+                 Assert.Equal("kept", File.ReadAllText(saved))
 
                  Dim bad = Path.Combine(folder, "bad.txt")
                  File.WriteAllLines(bad, {"0", "1", "1E-05", "1000", "many"})
