@@ -145,6 +145,7 @@ Public Class MIROZO_Main
         ' SelectedIndex is zero-based and mechanism numbers start at 1. The combo box holds six
         ' items, so only cases 1 to 6 can be reached from it.
         mechanism_number = CB_mechanisms.SelectedIndex + 1
+        Dim previous_image As System.Drawing.Image = PB_mechanism.Image
 
         Select Case mechanism_number
             Case 1
@@ -245,6 +246,8 @@ Public Class MIROZO_Main
             Case Else
                 MessageBox.Show("unknown mechanism selected")
         End Select
+        ' The image replaced above is released, and with it its file.
+        If previous_image IsNot Nothing AndAlso previous_image IsNot PB_mechanism.Image Then previous_image.Dispose()
 
         lbl_2.Visible = True
         lbl_3.Visible = True
