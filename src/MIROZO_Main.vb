@@ -944,36 +944,45 @@ Public Class MIROZO_Main
 
             lbl_4.Text = "4. Data Values"
             Dim LINEIN As StreamReader = New StreamReader(datafilename)
-            ' The first line is shown but not parsed.
-            RTB_Data.Text &= LINEIN.ReadLine()  ' prints first line (assumes first line is header line)
-            RTB_Data.Text &= Environment.NewLine
-            i = 0
-            ReDim DataFrequencies(num_freq_limit - 1), DataZRe(num_freq_limit - 1), DataZIm(num_freq_limit - 1), DataMinus_ZIm(num_freq_limit - 1)
-            ReDim DataZAbs(num_freq_limit - 1), DataZPhi(num_freq_limit - 1), DataLNFREQ(num_freq_limit - 1), DataLnZAbs(num_freq_limit - 1)
-            While LINEIN.Peek() > -1
-                INLINE = LINEIN.ReadLine()
-                ' Each later line needs at least three comma-separated numbers: frequency, ZRe,
-                ' ZIm. Extra columns are ignored. Fewer fields or a non-numeric field throws, and
-                ' so does a blank line.
-                temp = INLINE.Split(","c)
-                DataFrequencies(i) = Double.Parse(temp(0))
-                DataZRe(i) = Double.Parse(temp(1))
-                DataZIm(i) = Double.Parse(temp(2))
-                ' The sign matches Minus_ZIm for the simulated data.
-                DataMinus_ZIm(i) = -DataZIm(i)
-                ' The Bode values, as generate_frequencies and calculate_remaining_Z give them for
-                ' the simulated data.
-                DataLNFREQ(i) = Math.Log(DataFrequencies(i))
-                DataZAbs(i) = Math.Sqrt((DataZRe(i) ^ 2) + (DataZIm(i) ^ 2))
-                DataZPhi(i) = Math.Atan(DataZIm(i) / DataZRe(i))
-                DataLnZAbs(i) = Math.Log(DataZAbs(i))
-                i = i + 1
-                RTB_Data.Text &= INLINE & Environment.NewLine
-            End While
-            ' Counts the data lines only, not the header.
-            Data_num_freq = i
-            MessageBox.Show("Number of data points = " & Data_num_freq.ToString & "  ")
-            LINEIN.Close()
+            ' A line that fails to parse is reported, as in read_param_values, and the lines before it
+            ' are kept. Finally closes the file either way.
+            Try
+                ' The first line is shown but not parsed.
+                RTB_Data.Text &= LINEIN.ReadLine()  ' prints first line (assumes first line is header line)
+                RTB_Data.Text &= Environment.NewLine
+                i = 0
+                While LINEIN.Peek() > -1
+                    INLINE = LINEIN.ReadLine()
+                    ' Each line grows the arrays to i + 1 elements, so they hold the lines read, however many.
+                    ReDim Preserve DataFrequencies(i), DataZRe(i), DataZIm(i), DataMinus_ZIm(i)
+                    ReDim Preserve DataZAbs(i), DataZPhi(i), DataLNFREQ(i), DataLnZAbs(i)
+                    ' Each later line needs at least three comma-separated numbers: frequency, ZRe,
+                    ' ZIm. Extra columns are ignored. Fewer fields or a non-numeric field throws, and
+                    ' so does a blank line.
+                    temp = INLINE.Split(","c)
+                    DataFrequencies(i) = Double.Parse(temp(0))
+                    DataZRe(i) = Double.Parse(temp(1))
+                    DataZIm(i) = Double.Parse(temp(2))
+                    ' The sign matches Minus_ZIm for the simulated data.
+                    DataMinus_ZIm(i) = -DataZIm(i)
+                    ' The Bode values, as generate_frequencies and calculate_remaining_Z give them for
+                    ' the simulated data.
+                    DataLNFREQ(i) = Math.Log(DataFrequencies(i))
+                    DataZAbs(i) = Math.Sqrt((DataZRe(i) ^ 2) + (DataZIm(i) ^ 2))
+                    DataZPhi(i) = Math.Atan(DataZIm(i) / DataZRe(i))
+                    DataLnZAbs(i) = Math.Log(DataZAbs(i))
+                    i = i + 1
+                    RTB_Data.Text &= INLINE & Environment.NewLine
+                End While
+                ' Counts the data lines only, not the header.
+                Data_num_freq = i
+                MessageBox.Show("Number of data points = " & Data_num_freq.ToString & "  ")
+            Catch ex As Exception
+                Data_num_freq = i
+                MessageBox.Show("Problem with input file, Please ensure that all values are there")
+            Finally
+                LINEIN.Close()
+            End Try
 
         End If
     End Sub

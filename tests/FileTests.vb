@@ -62,6 +62,13 @@ Public Class FileTests
                  File.WriteAllLines(bad, {"0", "1", "1E-05", "1000", "many"})
                  messages = Answering(Sub() main.ToolStripMenuItem1.PerformClick(), bad, "")
                  Assert.StartsWith("Problem with input file", Assert.Single(messages))
+
+                 ' A blank line in a data file is reported, and the lines before it are kept.
+                 File.WriteAllLines(bad, {"f,ZRe,ZIm", "100,12,-3", "", "10,15,-5"})
+                 main.CB_load_data.Checked = True
+                 messages = Answering(Sub() main.Btn_load_data.PerformClick(), bad, "")
+                 Assert.StartsWith("Problem with input file", Assert.Single(messages))
+                 Assert.Equal(1, DALNOVO.modglobals.Data_num_freq)
              End Sub)
     End Sub
 
@@ -72,22 +79,24 @@ Public Class FileTests
                  ' A Run first trims the measured-data arrays to the data loaded so far.
                  main.btn_run.PerformClick()
                  Dim data = Path.Combine(folder, "data.csv")
-                 File.WriteAllLines(data, {"f,ZRe,ZIm", "100,12,-3", "10,15,-5", "1,20,-4"})
+                 ' More lines than the 100 frequencies a simulation can have.
+                 Dim more = Enumerable.Range(1, 100).Select(Function(n) "0.5,30," & n)
+                 File.WriteAllLines(data, {"f,ZRe,ZIm", "100,12,-3", "10,15,-5", "1,20,-4"}.Concat(more))
                  main.CB_load_data.Checked = True
                  Dim messages = Answering(Sub() main.Btn_load_data.PerformClick(), data, "")
                  Assert.Equal(data, main.txt_load_data.Text)
                  Assert.Contains("10,15,-5", main.RTB_Data.Text)
-                 Assert.Equal("Number of data points = 3", Assert.Single(messages).Trim())
+                 Assert.Equal("Number of data points = 103", Assert.Single(messages).Trim())
 
                  main.btn_run.PerformClick()
                  Dim complexPlane = Curve(Nyquist().ZGC_Nyquist, "Experimental").Points
                  Dim bodeZ = Curve(Bode().ZGC_Bode_Z, "Experimental").Points
                  Dim bodePhi = Curve(Bode().ZGC_Bode_phi, "Experimental").Points
-                 Assert.Equal(3, complexPlane.Count)
+                 Assert.Equal(103, complexPlane.Count)
                  Assert.Equal(New PointPair(15, 5), complexPlane(1))
                  Assert.Equal(New PointPair(Math.Log(10), Math.Log(Math.Sqrt(15 ^ 2 + 5 ^ 2))), bodeZ(1))
                  Assert.Equal(New PointPair(Math.Log(10), Math.Atan(-5 / 15)), bodePhi(1))
-                 Assert.Equal(3, bodeZ.Count)
+                 Assert.Equal(103, bodeZ.Count)
              End Sub)
     End Sub
 
