@@ -83,8 +83,8 @@ Partial Class MIROZO_Main
         Me.lbl_4 = New System.Windows.Forms.Label
         Me.MS_Main = New System.Windows.Forms.MenuStrip
         Me.FileToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.OpenToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.SaveToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ExitToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
@@ -105,7 +105,7 @@ Partial Class MIROZO_Main
         Me.Btn_load_data = New System.Windows.Forms.Button
         Me.CB_load_data = New System.Windows.Forms.CheckBox
         Me.txt_load_data = New System.Windows.Forms.TextBox
-        Me.Label1 = New System.Windows.Forms.Label
+        Me.lbl_load_data = New System.Windows.Forms.Label
         Me.OFD_load_data = New System.Windows.Forms.OpenFileDialog
         Me.TC_param.SuspendLayout()
         Me.TP_V.SuspendLayout()
@@ -689,22 +689,22 @@ Partial Class MIROZO_Main
         '
         'FileToolStripMenuItem1
         '
-        Me.FileToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripMenuItem2, Me.ExitToolStripMenuItem1})
+        Me.FileToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenToolStripMenuItem1, Me.SaveToolStripMenuItem1, Me.ExitToolStripMenuItem1})
         Me.FileToolStripMenuItem1.Name = "FileToolStripMenuItem1"
         Me.FileToolStripMenuItem1.Size = New System.Drawing.Size(35, 20)
         Me.FileToolStripMenuItem1.Text = "&File"
         '
-        'ToolStripMenuItem1
+        'OpenToolStripMenuItem1
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(100, 22)
-        Me.ToolStripMenuItem1.Text = "&Open"
+        Me.OpenToolStripMenuItem1.Name = "OpenToolStripMenuItem1"
+        Me.OpenToolStripMenuItem1.Size = New System.Drawing.Size(100, 22)
+        Me.OpenToolStripMenuItem1.Text = "&Open"
         '
-        'ToolStripMenuItem2
+        'SaveToolStripMenuItem1
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(100, 22)
-        Me.ToolStripMenuItem2.Text = "&Save"
+        Me.SaveToolStripMenuItem1.Name = "SaveToolStripMenuItem1"
+        Me.SaveToolStripMenuItem1.Size = New System.Drawing.Size(100, 22)
+        Me.SaveToolStripMenuItem1.Text = "&Save"
         '
         'ExitToolStripMenuItem1
         '
@@ -841,16 +841,16 @@ Partial Class MIROZO_Main
         Me.txt_load_data.Size = New System.Drawing.Size(241, 20)
         Me.txt_load_data.TabIndex = 11
         '
-        'Label1
+        'lbl_load_data
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.BackColor = System.Drawing.Color.PaleTurquoise
-        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.Location = New System.Drawing.Point(526, 134)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(127, 20)
-        Me.Label1.TabIndex = 12
-        Me.Label1.Text = "Load Data File"
+        Me.lbl_load_data.AutoSize = True
+        Me.lbl_load_data.BackColor = System.Drawing.Color.PaleTurquoise
+        Me.lbl_load_data.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_load_data.Location = New System.Drawing.Point(526, 134)
+        Me.lbl_load_data.Name = "lbl_load_data"
+        Me.lbl_load_data.Size = New System.Drawing.Size(127, 20)
+        Me.lbl_load_data.TabIndex = 12
+        Me.lbl_load_data.Text = "Load Data File"
         '
         'OFD_load_data
         '
@@ -862,7 +862,7 @@ Partial Class MIROZO_Main
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(935, 626)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lbl_load_data)
         Me.Controls.Add(Me.txt_load_data)
         Me.Controls.Add(Me.CB_load_data)
         Me.Controls.Add(Me.Btn_load_data)
@@ -979,14 +979,14 @@ Partial Class MIROZO_Main
     Friend WithEvents txt_bm2 As System.Windows.Forms.TextBox
     Friend WithEvents lbl_km20 As System.Windows.Forms.Label
     Friend WithEvents lbl_bm2 As System.Windows.Forms.Label
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OFD_paramfile As System.Windows.Forms.OpenFileDialog
     Friend WithEvents SFD_paramfile As System.Windows.Forms.SaveFileDialog
     Friend WithEvents Btn_load_data As System.Windows.Forms.Button
     Friend WithEvents CB_load_data As System.Windows.Forms.CheckBox
     Friend WithEvents txt_load_data As System.Windows.Forms.TextBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_load_data As System.Windows.Forms.Label
     Friend WithEvents OFD_load_data As System.Windows.Forms.OpenFileDialog
 
 End Class

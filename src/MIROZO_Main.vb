@@ -381,9 +381,9 @@ Public Class MIROZO_Main
 
     '========================================
 
-    Private Sub ToolStripMenuItem1_Click _
+    Private Sub OpenToolStripMenuItem1_Click _
     (ByVal sender As System.Object, ByVal e As System.EventArgs) _
-    Handles ToolStripMenuItem1.Click
+    Handles OpenToolStripMenuItem1.Click
 
         If OFD_paramfile.ShowDialog() = DialogResult.OK Then
             openfilename = OFD_paramfile.FileName
@@ -394,9 +394,9 @@ Public Class MIROZO_Main
 
     '========================================
 
-    Private Sub ToolStripMenuItem2_Click _
+    Private Sub SaveToolStripMenuItem1_Click _
     (ByVal sender As System.Object, ByVal e As System.EventArgs) _
-    Handles ToolStripMenuItem2.Click
+    Handles SaveToolStripMenuItem1.Click
 
         ' A cancelled dialog saves nothing, not even to the file chosen last time.
         If SFD_paramfile.ShowDialog() = DialogResult.OK Then

@@ -33,7 +33,7 @@ Public Class FileTests
                  Next
                  Dim expected = Parameters(main)
 
-                 Answering(Sub() main.ToolStripMenuItem2.PerformClick(), file, "")
+                 Answering(Sub() main.SaveToolStripMenuItem1.PerformClick(), file, "")
                  Assert.Equal(expected, IO.File.ReadAllLines(file))
 
                  main.CB_mechanisms.SelectedIndex = 0
@@ -41,7 +41,7 @@ Public Class FileTests
                  For Each box In boxes
                      box.Text = "0"
                  Next
-                 Answering(Sub() main.ToolStripMenuItem1.PerformClick(), file)
+                 Answering(Sub() main.OpenToolStripMenuItem1.PerformClick(), file)
                  Assert.Equal(expected, Parameters(main))
              End Sub)
     End Sub
@@ -54,13 +54,13 @@ Public Class FileTests
                  Dim saved = Path.Combine(folder, "saved.txt")
                  File.WriteAllText(saved, "kept")
                  DALNOVO.modglobals.savefilename = saved
-                 Dim messages = Answering(Sub() main.ToolStripMenuItem2.PerformClick(), Nothing, "")
+                 Dim messages = Answering(Sub() main.SaveToolStripMenuItem1.PerformClick(), Nothing, "")
                  Assert.Equal({"Please use a valid file name"}, messages)
                  Assert.Equal("kept", File.ReadAllText(saved))
 
                  Dim bad = Path.Combine(folder, "bad.txt")
                  File.WriteAllLines(bad, {"0", "1", "1E-05", "1000", "many"})
-                 messages = Answering(Sub() main.ToolStripMenuItem1.PerformClick(), bad, "")
+                 messages = Answering(Sub() main.OpenToolStripMenuItem1.PerformClick(), bad, "")
                  Assert.StartsWith("Problem with input file", Assert.Single(messages))
 
                  ' A blank line in a data file is reported, and the lines before it are kept.
