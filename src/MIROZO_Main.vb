@@ -50,7 +50,6 @@ Public Class MIROZO_Main
     ''' Faraday constant in C/mol, rounded to 96500.
     ''' </summary>
     Const F As Double = 96500
-    Const pi As Double = 3.141592653589793
 
     Private proceed As Boolean = True
 
@@ -58,7 +57,7 @@ Public Class MIROZO_Main
     ''' Each array has 101 elements (indices 0 to 100). N_numFreq sets no Maximum, so its default of
     ''' 100 applies, which matches the "(*max = 100)" label and keeps every loop index in range.
     ''' </summary>
-    Private Zf(100), ZfInv(100), Z(100), DT1(100), DT2(100) As Complex
+    Private Zf(num_freq_limit), ZfInv(num_freq_limit), Z(num_freq_limit), DT1(num_freq_limit), DT2(num_freq_limit) As Complex
 
     Private line_name As String
 
@@ -609,7 +608,7 @@ Public Class MIROZO_Main
             DT2(i) = (Const5 - Const4 * DT1(i)) / den2
 
             ZfInv(i) = RtInv - F * ((k1 - k2) * DT1(i) + k1 * DT2(i))
-            Z(i) = RSol + New Complex(1, 0) / (ZfInv(i) + New Complex(0, Omega(i) * Cd))
+            Z(i) = RSol + 1 / (ZfInv(i) + New Complex(0, Omega(i) * Cd))
             ZRe(i) = Z(i).Re
             ZIm(i) = Z(i).Im
         Next
@@ -789,7 +788,7 @@ Public Class MIROZO_Main
         scale = 10 ^ scale
         Dim fact As Double = min_freq
         Frequencies(0) = min_freq
-        Omega(0) = 2 * pi * Frequencies(0)
+        Omega(0) = 2 * Math.PI * Frequencies(0)
         LNFREQ(0) = Math.Log(Frequencies(0))
         ' Each frequency is the previous one times scale, so the last point matches max_freq only
         ' up to rounding.
@@ -797,7 +796,7 @@ Public Class MIROZO_Main
             fact = fact * scale
             Frequencies(i) = fact
             LNFREQ(i) = Math.Log(Frequencies(i))
-            Omega(i) = 2 * pi * Frequencies(i)
+            Omega(i) = 2 * Math.PI * Frequencies(i)
         Next i
 
     End Sub
@@ -931,7 +930,7 @@ Public Class MIROZO_Main
     End Sub
 
     Private Sub Btn_load_data_Click(sender As System.Object, e As System.EventArgs) Handles Btn_load_data.Click
-        Dim INLINE, temp(2) As String
+        Dim INLINE, fields() As String
         Dim i As Integer
         txt_load_data.Clear()
         If OFD_load_data.ShowDialog() = DialogResult.OK Then
@@ -959,10 +958,10 @@ Public Class MIROZO_Main
                     ' Each later line needs at least three comma-separated numbers: frequency, ZRe,
                     ' ZIm. Extra columns are ignored. Fewer fields or a non-numeric field throws, and
                     ' so does a blank line.
-                    temp = INLINE.Split(","c)
-                    DataFrequencies(i) = Double.Parse(temp(0))
-                    DataZRe(i) = Double.Parse(temp(1))
-                    DataZIm(i) = Double.Parse(temp(2))
+                    fields = INLINE.Split(","c)
+                    DataFrequencies(i) = Double.Parse(fields(0))
+                    DataZRe(i) = Double.Parse(fields(1))
+                    DataZIm(i) = Double.Parse(fields(2))
                     ' The sign matches Minus_ZIm for the simulated data.
                     DataMinus_ZIm(i) = -DataZIm(i)
                     ' The Bode values, as generate_frequencies and calculate_remaining_Z give them for
